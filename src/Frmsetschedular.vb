@@ -54,15 +54,17 @@ Public Class Frmsetschedular
             DateTimePicker1.Enabled = False
             cmbtimezone.Enabled = False
             txtcampaign.Text = "Campaign - " & DateTime.Now.ToString("dd.MM.yyyy hh.mm")
-            ' "1" selects the SMS layout: the campaign panel is shown, the form shrinks and the
-            ' buttons move to fixed positions; any other value keeps the designer layout with the
-            ' account-switch panel.
+            ' "1" selects the SMS layout: the campaign panel is shown at the top, the button-message
+            ' panel is hidden, the form shrinks and the buttons move to fixed positions; any other
+            ' value keeps the designer layout with the account-switch panel.
             If LicenseSettings.issmsbtn = "1" Then
                 GroupBox1.Text = "Schedule SMS Date and Time"
                 Me.Text = "Send or Schedule SMS"
                 GroupBox2.Visible = True
                 pnlcampaigncountry.Visible = True
                 pnlcampaigncountry.Size = New Size(487, 117)
+                pnlcampaigncountry.Location = New Point(12, 13)
+                pnlbuttons.Visible = False
                 Me.Size = New Size(523, 382)
                 pnlsendschedule.Location = New Point(12, 139)
                 pnlwhatsappswtich.Visible = False
@@ -111,15 +113,14 @@ Public Class Frmsetschedular
     End Sub
 
     ''' <summary>
-    ''' Cleared at the start of btnsubmit_Click; while it stays True, FormClosed records the close
-    ''' as a cancel ("3").
+    ''' Cleared by btnsubmit_Click just before it closes the form; while it stays True, FormClosed
+    ''' records the close as a cancel ("3").
     ''' </summary>
     Dim isClosedClicked = True
     Private Sub btnsubmit_Click(sender As Object, e As EventArgs) Handles btnsubmit.Click
         Try
             ' Reads the picker again so the stored ticks match what is on screen at submit time.
             LicenseSettings.scheduledate = DateTimePicker1.Value.Ticks.ToString()
-            isClosedClicked = False
 
             ' Resets the shared button fields first, so values from an earlier submit never carry
             ' over when the box is unchecked.
@@ -187,6 +188,7 @@ Public Class Frmsetschedular
                 End If
             End If
             ' An exception anywhere above is caught below, and the form stays open.
+            isClosedClicked = False
             Me.Close()
         Catch ex As Exception
 
@@ -275,13 +277,13 @@ Public Class Frmsetschedular
     End Sub
 
     ''' <summary>
-    ''' ToolTip1 is owner-drawn: this clears it to white and draws the template image as a square
-    ''' whose side is the image height.
+    ''' ToolTip1 is owner-drawn: this clears it to white and draws the template image at its own
+    ''' size.
     ''' </summary>
     Private Sub ToolTip1_Draw(sender As Object, e As DrawToolTipEventArgs) Handles ToolTip1.Draw
         e.DrawBackground()
         e.Graphics.Clear(Color.White)
-        e.Graphics.DrawImage(My.Resources.buttonTemplate, 0, 0, My.Resources.buttonTemplate.Height(), My.Resources.buttonTemplate.Height())
+        e.Graphics.DrawImage(My.Resources.buttonTemplate, 0, 0, My.Resources.buttonTemplate.Width(), My.Resources.buttonTemplate.Height())
     End Sub
 
     ''' <summary>
