@@ -49,10 +49,15 @@ Public Class FrmsetschedularTests
         Return MessageFrom(AddressOf dialog.btnsubmit.PerformClick)
     End Function
 
+    ''' <summary>Raises a control's event as the framework does, through its protected On method.</summary>
+    Private Sub Raise(box As Control, onMethod As String, e As EventArgs)
+        GetType(Control).GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {e})
+    End Sub
+
     ''' <summary>Types one key into a box and tells whether the box took it.</summary>
     Private Function Takes(box As TextBox, key As Char) As Boolean
         Dim e As New KeyPressEventArgs(key)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {e})
+        Raise(box, "OnKeyPress", e)
         Return Not e.Handled
     End Function
 
@@ -189,12 +194,11 @@ Public Class FrmsetschedularTests
         Dim box = Open("").txtswitchaftermsg
         Assert.True(Takes(box, "9"c))
         Assert.False(Takes(box, "a"c))
-        Dim leave = Sub() GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
         box.Text = "3"
-        leave()
+        Raise(box, "OnLeave", EventArgs.Empty)
         Assert.Equal("5", box.Text)
         box.Text = ""
-        leave()
+        Raise(box, "OnLeave", EventArgs.Empty)
         Assert.Equal("", box.Text)
     End Sub
 
