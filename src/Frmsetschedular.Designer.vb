@@ -116,7 +116,7 @@ Partial Class Frmsetschedular
         Me.btnsubmit.BackColor = System.Drawing.Color.FromArgb(CType(CType(21, Byte), Integer), CType(CType(9, Byte), Integer), CType(CType(55, Byte), Integer))
         Me.btnsubmit.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnsubmit.ForeColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.btnsubmit.Location = New System.Drawing.Point(546, 602)
+        Me.btnsubmit.Location = New System.Drawing.Point(546, 673)
         Me.btnsubmit.Margin = New System.Windows.Forms.Padding(4)
         Me.btnsubmit.Name = "btnsubmit"
         Me.btnsubmit.Size = New System.Drawing.Size(105, 37)
@@ -138,7 +138,7 @@ Partial Class Frmsetschedular
         'btnCancel
         '
         Me.btnCancel.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnCancel.Location = New System.Drawing.Point(410, 602)
+        Me.btnCancel.Location = New System.Drawing.Point(410, 673)
         Me.btnCancel.Margin = New System.Windows.Forms.Padding(4)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(103, 37)
@@ -240,9 +240,9 @@ Partial Class Frmsetschedular
         'pnlwhatsappswtich
         '
         Me.pnlwhatsappswtich.Controls.Add(Me.GroupBox3)
-        Me.pnlwhatsappswtich.Location = New System.Drawing.Point(16, 330)
+        Me.pnlwhatsappswtich.Location = New System.Drawing.Point(16, 377)
         Me.pnlwhatsappswtich.Name = "pnlwhatsappswtich"
-        Me.pnlwhatsappswtich.Size = New System.Drawing.Size(649, 258)
+        Me.pnlwhatsappswtich.Size = New System.Drawing.Size(649, 282)
         Me.pnlwhatsappswtich.TabIndex = 12
         '
         'GroupBox3
@@ -257,7 +257,7 @@ Partial Class Frmsetschedular
         Me.GroupBox3.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, System.Drawing.FontStyle.Bold)
         Me.GroupBox3.Location = New System.Drawing.Point(17, 13)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(615, 238)
+        Me.GroupBox3.Size = New System.Drawing.Size(615, 262)
         Me.GroupBox3.TabIndex = 0
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = " Switch WhatsApp accounts"
@@ -462,7 +462,7 @@ Partial Class Frmsetschedular
         Me.pnlbuttons.Controls.Add(Me.GroupBox4)
         Me.pnlbuttons.Location = New System.Drawing.Point(16, 160)
         Me.pnlbuttons.Name = "pnlbuttons"
-        Me.pnlbuttons.Size = New System.Drawing.Size(649, 164)
+        Me.pnlbuttons.Size = New System.Drawing.Size(649, 211)
         Me.pnlbuttons.TabIndex = 14
         '
         'ToolTip1
@@ -473,7 +473,7 @@ Partial Class Frmsetschedular
         '
         Me.chkclearwhatsapppath.AutoSize = True
         Me.chkclearwhatsapppath.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, System.Drawing.FontStyle.Bold)
-        Me.chkclearwhatsapppath.Location = New System.Drawing.Point(33, 612)
+        Me.chkclearwhatsapppath.Location = New System.Drawing.Point(33, 683)
         Me.chkclearwhatsapppath.Name = "chkclearwhatsapppath"
         Me.chkclearwhatsapppath.Size = New System.Drawing.Size(190, 24)
         Me.chkclearwhatsapppath.TabIndex = 13
@@ -485,7 +485,7 @@ Partial Class Frmsetschedular
         Me.Label12.AutoSize = True
         Me.Label12.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.Color.Blue
-        Me.Label12.Location = New System.Drawing.Point(224, 613)
+        Me.Label12.Location = New System.Drawing.Point(224, 684)
         Me.Label12.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(26, 23)
@@ -498,7 +498,7 @@ Partial Class Frmsetschedular
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(676, 663)
+        Me.ClientSize = New System.Drawing.Size(676, 734)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.chkclearwhatsapppath)
         Me.Controls.Add(Me.pnlbuttons)

@@ -83,8 +83,8 @@ Public Class Frmsetschedular
             Dim color2 As Color = New Color
             Dim c1() = Split(LicenseSettings.hcolorcode, " ")
             Dim c2() = Split(LicenseSettings.mcolorcode, " ")
-            ' The icon path is built from the working directory, not the executable's folder.
-            Me.Icon = New Icon(IO.Path.Combine(IO.Directory.GetCurrentDirectory & "/Images", "favicon.ico"), 32, 32)
+            ' The icon path is built from the executable's folder, so any working directory finds it.
+            Me.Icon = New Icon(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory & "/Images", "favicon.ico"), 32, 32)
         Catch ex As Exception
             ' Any load failure shows the stack trace and leaves the form open with whatever was
             ' set so far.
@@ -187,11 +187,11 @@ Public Class Frmsetschedular
                     IO.File.Delete(WhatsappBulkSenderModule.GetDataProfile & "\XpathDetails.xml")
                 End If
             End If
-            ' An exception anywhere above is caught below, and the form stays open.
+            ' An exception anywhere above is caught below: its message is shown and the form stays open.
             isClosedClicked = False
             Me.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -257,8 +257,10 @@ Public Class Frmsetschedular
     End Sub
 
     Private Sub txtswitchaftermsg_Leave(sender As Object, e As EventArgs) Handles txtswitchaftermsg.Leave
-        ' Raises any value below 5 to 5, so "3" becomes "5"; empty text is left alone.
-        If Not String.IsNullOrEmpty(Me.txtswitchaftermsg.Text) AndAlso Integer.Parse(Me.txtswitchaftermsg.Text) < 5 Then
+        ' Raises any value below 5 to 5, so "3" becomes "5", and so does pasted text that is no
+        ' number; empty text is left alone.
+        Dim switchafter As Integer
+        If Not String.IsNullOrEmpty(Me.txtswitchaftermsg.Text) AndAlso (Not Integer.TryParse(Me.txtswitchaftermsg.Text, switchafter) OrElse switchafter < 5) Then
             Me.txtswitchaftermsg.Text = "5"
         End If
     End Sub
