@@ -133,24 +133,23 @@ Public Class Frmsetschedular
 
             ' Blank labels fall back to the defaults set just above.
             If Not String.IsNullOrEmpty(txtcallbuttonlabel.Text) Then
-                Whatsapp.phoneNumberbuttonlabel = txtcallbuttonlabel.Text.ToString()
+                Whatsapp.phoneNumberbuttonlabel = txtcallbuttonlabel.Text
             End If
             If Not String.IsNullOrEmpty(txturlbuttonlabel.Text) Then
-                Whatsapp.urlbuttonlabel = txturlbuttonlabel.Text.ToString()
+                Whatsapp.urlbuttonlabel = txturlbuttonlabel.Text
             End If
 
             If chkconfirm.Checked = True Then
                 Whatsapp.sendbuttonmessage = True
                 If Not String.IsNullOrEmpty(txturlbutton.Text) Then
-                    Dim UriStat As Boolean = Uri.IsWellFormedUriString(txturlbutton.Text, UriKind.Absolute)
-                    If Not UriStat Then
+                    If Not Uri.IsWellFormedUriString(txturlbutton.Text, UriKind.Absolute) Then
                         MessageBox.Show("Please enter a valid url")
                         Exit Sub
                     End If
                 End If
-                Whatsapp.phoneNumberbuttontext = txtbuttoncall.Text.ToString()
+                Whatsapp.phoneNumberbuttontext = txtbuttoncall.Text
 
-                Whatsapp.urlbuttontext = txturlbutton.Text.ToString()
+                Whatsapp.urlbuttontext = txturlbutton.Text
             Else
                 Whatsapp.phoneNumberbuttontext = ""
                 Whatsapp.urlbuttontext = ""
