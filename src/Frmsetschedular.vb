@@ -76,13 +76,7 @@ Public Class Frmsetschedular
                 Me.Text = "Send or Schedule WhatsApp"
                 GroupBox2.Visible = False
                 pnlcampaigncountry.Visible = False
-                If pnlcampaigncountry.Visible = False Then
-                End If
             End If
-            Dim color1 As Color = New Color
-            Dim color2 As Color = New Color
-            Dim c1() = Split(LicenseSettings.hcolorcode, " ")
-            Dim c2() = Split(LicenseSettings.mcolorcode, " ")
             ' The icon path is built from the executable's folder, so any working directory finds it.
             Me.Icon = New Icon(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory & "/Images", "favicon.ico"), 32, 32)
         Catch ex As Exception
@@ -101,11 +95,7 @@ Public Class Frmsetschedular
             chkaccountlist.Items.Clear()
             Using addForm As New FrmAccounts
                 For Each accountDetail In WhatsappBulkSenderModule.LoadAccount()
-                    Dim listViewItem As New ListViewItem
-                    listViewItem.Tag = accountDetail.AccountPath
-                    listViewItem.Text = accountDetail.AccountName
-                    listViewItem.SubItems.Add(accountDetail.AccountPath)
-                    chkaccountlist.Items.Add(listViewItem.Text)
+                    chkaccountlist.Items.Add(accountDetail.AccountName)
                 Next
             End Using
         Catch ex As Exception

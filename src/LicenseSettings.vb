@@ -5,8 +5,6 @@ Public Class LicenseSettings
     Public Shared frmscheduledvalues As String
     Public Shared scheduledate As String
     Public Shared issmsbtn As String
-    Public Shared hcolorcode As String
-    Public Shared mcolorcode As String
     Public Shared countrycode As String
     Public Shared campaignname As String
     Public Shared AccountSwitchIds As String
