@@ -36,7 +36,7 @@ Public Class Frmsetschedular
         chkclearwhatsapppath.Checked = False
         ToolTip1.SetToolTip(PictureBox1, "Enter the email address through which you have made the payment on the vendor.example website.")
         ToolTip2.SetToolTip(Label12, "Only tick this checkbox if your WhatsApp messages are not going properly, else keep it unchecked.")
-        AddHandler Me.ToolTip1.Popup, New PopupEventHandler(AddressOf ToolTip1_Popup)
+        AddHandler Me.ToolTip1.Popup, AddressOf ToolTip1_Popup
         Try
             bindAccounts()
             isClosedClicked = True
@@ -282,10 +282,10 @@ Public Class Frmsetschedular
     ''' without the image the tooltip is cancelled.
     ''' </summary>
     Private Sub ToolTip1_Popup(sender As Object, e As PopupEventArgs) Handles ToolTip1.Popup
-        Dim mToolTip = My.Resources.buttonTemplate
+        Dim template = My.Resources.buttonTemplate
 
-        If mToolTip IsNot Nothing Then
-            e.ToolTipSize = New Size(mToolTip.Width + 50, mToolTip.Height + 50)
+        If template IsNot Nothing Then
+            e.ToolTipSize = New Size(template.Width + 50, template.Height + 50)
         Else
             e.Cancel = True
         End If
