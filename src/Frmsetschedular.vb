@@ -234,11 +234,11 @@ Public Class Frmsetschedular
     End Sub
 
     ''' <summary>
-    ''' Only backspace (8) and ASCII digits 48–57 pass, so with MaxLength 3 the box holds a plain
+    ''' Only backspace and ASCII digits 48–57 pass, so with MaxLength 3 the box holds a plain
     ''' number of up to three digits.
     ''' </summary>
     Private Sub txtswitchaftermsg_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtswitchaftermsg.KeyPress
-        If (Asc(e.KeyChar) <> 8) Then
+        If e.KeyChar <> ControlChars.Back Then
             If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) Then
                 e.Handled = True
             End If

@@ -170,7 +170,7 @@ Public Class FrmsetschedularTests
     Public Sub CountryCodeTakesDigitsOnly()
         Dim box = Open("1").txtcountrycode
         Assert.True(Takes(box, "4"c))
-        Assert.True(Takes(box, ChrW(8)))
+        Assert.True(Takes(box, ControlChars.Back))
         Assert.False(Takes(box, "+"c))
         Assert.Equal(3, box.MaxLength)
     End Sub
